@@ -59,7 +59,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btMakeCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMakeCall.Click
-        boxIP = "255.255.255.255" 'set the box address to broadcast
+        boxIP = System.Configuration.ConfigurationManager.AppSettings("BroadcastIP") 'set the box address to broadcast
 
         ' All timestamps are taken when the records are built, before any wait. So the end record
         ' carries the build time, not the time it is sent.
