@@ -12,7 +12,7 @@ Friend Module Udp
 
     Public Function Listen(ByVal address As String, Optional ByVal port As Integer = 0) As UdpClient
         Dim listener As New UdpClient(New IPEndPoint(IPAddress.Parse(address), port))
-        listener.Client.ReceiveTimeout = 3000
+        listener.Client.ReceiveTimeout = 10000
         Return listener
     End Function
 
