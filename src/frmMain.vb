@@ -59,6 +59,8 @@ Public Class frmMain
     End Sub
 
     Private Sub btMakeCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMakeCall.Click
+        ' waitFor lets other clicks run, so the button stays disabled until the records are sent.
+        btMakeCall.Enabled = False
         boxIP = System.Configuration.ConfigurationManager.AppSettings("BroadcastIP") 'set the box address to broadcast
 
         ' All timestamps are taken when the records are built, before any wait. So the end record
@@ -157,23 +159,28 @@ Public Class frmMain
 
         End If
 
-
+        btMakeCall.Enabled = True
     End Sub
     Public Sub udpConnect()
+        ' A client left open by an earlier connect is closed before it is replaced.
+        udpDisconnect()
         Try
             ' Parsing fails on an empty port or a bad address. A port above 65535 also fails,
-            ' because the textbox allows 6 digits. When this happens no new client is created and
-            ' only the message box is shown.
+            ' because the textbox allows 6 digits. When this happens no client is kept, the sends
+            ' that follow send nothing, and only the message box is shown.
             Dim remoteEP As New IPEndPoint(IPAddress.Parse(boxIP), Integer.Parse(boxPort))
             myUdpClient = New UdpClient()
             ' Connect fixes the default remote endpoint, so Send can be called without an address.
             myUdpClient.Connect(remoteEP)
         Catch ex As Exception
+            udpDisconnect()
+            myUdpClient = Nothing
             MsgBox("Exception: " + ex.ToString, MsgBoxStyle.OkCancel, "Expection Thrown")
         End Try
     End Sub
 
     Public Sub udpSendMessage(ByVal myMessage As String)
+        If myUdpClient Is Nothing Then Exit Sub
         Try
             Dim sendBytes As [Byte]() = Encoding.ASCII.GetBytes(myMessage)
             myUdpClient.Send(sendBytes, sendBytes.Length)
@@ -183,6 +190,7 @@ Public Class frmMain
     End Sub
     'The char "C" is used as the filler byte
     Public Sub udpSendMessageWByte(ByVal myMessage As String, ByVal byteNumber As Byte)
+        If myUdpClient Is Nothing Then Exit Sub
         Try
             Dim sendBytes As [Byte]() = Encoding.ASCII.GetBytes(myMessage + "C")
 
@@ -198,6 +206,7 @@ Public Class frmMain
         End Try
     End Sub
     Public Sub udpSendMessageWByteArray(ByVal myMessage As String, ByVal byteNumber() As Byte)
+        If myUdpClient Is Nothing Then Exit Sub
         Try
             Dim myString As String = ""
             For i As Integer = 0 To byteNumber.Length - 1
@@ -230,7 +239,7 @@ Public Class frmMain
 
     ''' <summary>
     ''' This is a busy wait that keeps pumping window messages so the form stays responsive. Other
-    ''' handlers, including another click of btMakeCall, can run during the wait.
+    ''' handlers can run during the wait; btMakeCall is disabled while it sends.
     ''' </summary>
     Public Sub waitFor(ByVal interval As Integer)
         Dim myWatch As New Stopwatch

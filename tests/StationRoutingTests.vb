@@ -18,10 +18,13 @@ Public Class StationRoutingTests
     <Fact>
     Public Sub StartAndEndRecordsGoToStation1()
         Using listener = Listen("127.0.0.1"), frm = StationRoutingForm(PortOf(listener))
+            ' A second click, taken while the first call waits between its records, sends nothing.
+            frm.BeginInvoke(New Action(AddressOf frm.btMakeCall.PerformClick))
             frm.btMakeCall.PerformClick()
             Assert.Matches(Header & StartRecord, NextText(listener))
             Assert.Matches(Header & EndRecord, NextText(listener))
             Assert.Equal(0, listener.Available)
+            Assert.True(frm.btMakeCall.Enabled)
         End Using
     End Sub
 
