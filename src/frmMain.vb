@@ -258,7 +258,7 @@ Public Class frmMain
         End If
     End Sub
     'Handle Key press of port TextBox
-    Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbBoxPort.KeyPress
+    Private Sub tbBoxPort_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbBoxPort.KeyPress
         ' Only backspace (8) and the digits 0-9 (48-57) pass. This check runs only on key presses.
         If Asc(e.KeyChar) <> 8 Then
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
