@@ -38,7 +38,7 @@ Partial Class frmMain
         Me.ipStation2 = New IPControlsClass.IPInput
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox
+        Me.ckbStation2 = New System.Windows.Forms.CheckBox
         Me.Label6 = New System.Windows.Forms.Label
         Me.tbBoxPort = New System.Windows.Forms.TextBox
         Me.Label7 = New System.Windows.Forms.Label
@@ -208,15 +208,15 @@ Partial Class frmMain
         Me.Label5.Text = "Enter Workstation IP" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Address(es)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Do NOT use se" & _
             "ver IP"
         '
-        'CheckBox1
+        'ckbStation2
         '
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Enabled = False
-        Me.CheckBox1.Location = New System.Drawing.Point(63, 429)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(15, 14)
-        Me.CheckBox1.TabIndex = 14
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        Me.ckbStation2.AutoSize = True
+        Me.ckbStation2.Enabled = False
+        Me.ckbStation2.Location = New System.Drawing.Point(63, 429)
+        Me.ckbStation2.Name = "ckbStation2"
+        Me.ckbStation2.Size = New System.Drawing.Size(15, 14)
+        Me.ckbStation2.TabIndex = 14
+        Me.ckbStation2.UseVisualStyleBackColor = True
         '
         'Label6
         '
@@ -350,7 +350,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.tbBoxPort)
         Me.Controls.Add(Me.Label6)
-        Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.ckbStation2)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.ipStation2)
         Me.Controls.Add(Me.Label4)
@@ -388,7 +388,7 @@ Partial Class frmMain
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents ckbDollarSign As System.Windows.Forms.CheckBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbStation2 As System.Windows.Forms.CheckBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents tbBoxPort As System.Windows.Forms.TextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label

@@ -45,15 +45,15 @@ Public Class frmMain
     End Function
 
     Private Sub rbBroadcast_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbBroadcast.CheckedChanged
-        ' Clearing CheckBox1 raises its handler, which disables ipStation2 as well.
+        ' Clearing ckbStation2 raises its handler, which disables ipStation2 as well.
         If rbBroadcast.Checked = True Then
             ipStation1.Enabled = False
             ipStation2.Enabled = False
-            CheckBox1.Checked = False
-            CheckBox1.Enabled = False
+            ckbStation2.Checked = False
+            ckbStation2.Enabled = False
         Else
             ipStation1.Enabled = True
-            CheckBox1.Enabled = True
+            ckbStation2.Enabled = True
         End If
 
     End Sub
@@ -130,7 +130,7 @@ Public Class frmMain
             End If
             udpDisconnect()
 
-            ' ipStation2 is enabled only while CheckBox1 is checked. The second station gets the
+            ' ipStation2 is enabled only while ckbStation2 is checked. The second station gets the
             ' whole sequence again only after the first one has finished, so it arrives up to 6
             ' seconds later.
             If ipStation2.Enabled = True Then
@@ -250,8 +250,8 @@ Public Class frmMain
         myWatch.Stop()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        If CheckBox1.Checked = True Then
+    Private Sub ckbStation2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckbStation2.CheckedChanged
+        If ckbStation2.Checked = True Then
             ipStation2.Enabled = True
         Else
             ipStation2.Enabled = False

@@ -32,7 +32,7 @@ Public Class StationRoutingTests
     Public Sub CheckedStation2GetsTheSameSequenceAfterStation1()
         Using station1 = Listen("127.0.0.1"), station2 = Listen("127.0.0.2", PortOf(station1)),
               frm = StationRoutingForm(PortOf(station1))
-            frm.CheckBox1.Checked = True
+            frm.ckbStation2.Checked = True
             frm.ipStation2.Text = "127.0.0.2"
             ' Each listener records what it receives in the order of arrival across both.
             Dim arrivals As New ConcurrentQueue(Of Tuple(Of String, String))

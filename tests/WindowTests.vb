@@ -8,15 +8,15 @@ Public Class WindowTests
         Using frm = ShownForm(3520)
             frm.rbSR.Checked = True
             Assert.True(frm.ipStation1.Enabled)
-            Assert.True(frm.CheckBox1.Enabled)
+            Assert.True(frm.ckbStation2.Enabled)
             Assert.False(frm.ipStation2.Enabled)
-            frm.CheckBox1.Checked = True
+            frm.ckbStation2.Checked = True
             Assert.True(frm.ipStation2.Enabled)
             frm.rbBroadcast.Checked = True
             Assert.False(frm.ipStation1.Enabled)
             Assert.False(frm.ipStation2.Enabled)
-            Assert.False(frm.CheckBox1.Checked)
-            Assert.False(frm.CheckBox1.Enabled)
+            Assert.False(frm.ckbStation2.Checked)
+            Assert.False(frm.ckbStation2.Enabled)
         End Using
     End Sub
 
