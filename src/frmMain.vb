@@ -32,16 +32,14 @@ Public Class frmMain
         'I removed the @ sign from these variables. In VB6 a @ sign was an easy
         'way to convert strings to variables. In VB.net date conversioins get
         'overly complicated and involve legacy commands.
-        getDateShort = Format(DateTime.Now, "MM/dd hh:mm tt")  ' time as 02/20 04:00 PM
-        Return getDateShort
+        Return Format(DateTime.Now, "MM/dd hh:mm tt")  ' time as 02/20 04:00 PM
     End Function
     Private Function getDateLong() As String
         'I removed the @ sign from these variables. In VB6 a @ sign was an easy
         'way to convert strings to variables. In VB.net date conversioins get
         'overly complicated and involve legacy commands.
         'for the $ check you use HH to use 24 hour times.
-        getDateLong = Format(DateTime.Now, "MM/dd HH:mm:ss") + vbCrLf
-        Return getDateLong
+        Return Format(DateTime.Now, "MM/dd HH:mm:ss") + vbCrLf
     End Function
 
     Private Sub rbBroadcast_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbBroadcast.CheckedChanged
